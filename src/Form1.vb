@@ -482,6 +482,7 @@ Public Class Form1
         Label6.Text = " PUNTI " + PUNTI.ToString + "     ERRORI N. " + ERRORE.ToString
         Label5.Visible = False
         dom = dom + 1
+        ERRORElocale = 0
         If dom Mod 2 = 0 Then
             Label7.BackColor = Color.Beige
         Else
@@ -587,7 +588,7 @@ Public Class Form1
             Dim ritardo2 As Integer
             For ritardo2 = 0 To 15000 : Next
 
-            ' In help mode a correct copy earns only 2 points, and ERRORElocale is not reset.
+            ' In help mode a correct copy earns only 2 points.
             If AIUTO = 1 Then
                 PUNTI = PUNTI + 2
                 Exit Sub

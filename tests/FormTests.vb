@@ -98,5 +98,7 @@ Public Class FormTests
         Assert.Contains("TUA RISPOSTA NON VALIDA -->  BAD", asked(3))
         Assert.Contains("Label6= PUNTI -10     ERRORI N. 2 | Label7=No, prova ancora. ERRORI 2 /  giusto  / X / ", asked(4))
         Assert.Contains("Label6= PUNTI -30     ERRORI N. 3", asked(5))
+        Dim helped = Questions(RunPupil("run", "NO", "bad", "bad", "AIUTO", "X", "N", "bad", "C").Lines)
+        Assert.Equal("domanda n. 2", Title(helped.Last()))
     End Sub
 End Class
