@@ -404,26 +404,26 @@ Public Class Form1
     Sub domande()
         ' Entries 63 and 64 are shared by every problem and are not offset by giri. Each holds the
         ' sign expected for a multiplication.
-        giusto = paroleProblema1(6 * 9 + 9)
+        giusto = paroleProblema1(63)
 
         quesito = "operazione con " + paroleProblema1(13 + giri) + vbCrLf + _
                     "(+ - x : ) ?"
         ControllaRisposta()
 
 
-        giusto = paroleProblema1(6 * 9 + 10)
+        giusto = paroleProblema1(64)
         quesito = "operazione con " + paroleProblema1(14 + giri) + vbCrLf + _
                     "(+ - x : ) ? "
         ControllaRisposta()
 
         giusto = paroleProblema1(9 + giri)
         ' For block 0 this reads "risultato di 25X10", and the expected answer is 250.
-        quesito = "risultato di " + paroleProblema1(17 + giri) + paroleProblema1(6 * 9 + 9) + paroleProblema1(16 + giri)
+        quesito = "risultato di " + paroleProblema1(17 + giri) + paroleProblema1(63) + paroleProblema1(16 + giri)
         ControllaRisposta()
         lbSchema3.Text = paroleProblema1(9 + giri) + "  " + paroleProblema1(6 + giri) + vbCrLf + paroleProblema1(7 + giri) + vbCrLf + paroleProblema1(8 + giri)
 
         giusto = paroleProblema1(10 + giri)
-        quesito = "risultato di " + paroleProblema1(19 + giri) + paroleProblema1(6 * 9 + 10) + paroleProblema1(18 + giri)
+        quesito = "risultato di " + paroleProblema1(19 + giri) + paroleProblema1(64) + paroleProblema1(18 + giri)
         ControllaRisposta()
         lbSchema2.Text = giusto + "  " + paroleProblema1(3 + giri) + vbCrLf + paroleProblema1(4 + giri) + vbCrLf + paroleProblema1(5 + giri)
         giusto = paroleProblema1(9 + giri)
@@ -442,7 +442,7 @@ Public Class Form1
 
 
         ' Entry 65 is the shared subtraction sign.
-        giusto = paroleProblema1(59 + 6)
+        giusto = paroleProblema1(65)
         quesito = "operazione con " + paroleProblema1(15 + giri) + vbCrLf + _
                     "(+ - x : ) ? "
         ControllaRisposta()
