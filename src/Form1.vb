@@ -169,7 +169,7 @@ Public Class Form1
         " kg PESO NETTO TOTALE",
         " kg PESO NETTO TOTALE"
     }
-    Dim parolaiPSILOn As New List(Of String) From {
+    Dim parolaIPSILON As New List(Of String) From {
         " kg PESO LORDO TOTALE",
         "kg PESO LORDO TOTALE ",
         "kg PESO LORDO TOTALE"
@@ -180,8 +180,8 @@ Public Class Form1
         "kg PESO TARA "
     }
     Dim domandaProblema As String = " spesa unitaria?"
-    Dim NUMy As String
-    Dim unicosCHEMI As String
+    Dim NUMY As String
+    Dim unicoSchema As String
     Dim NUMZ As String
     Dim testopro As String
     Dim problema As Integer = 0
@@ -255,9 +255,9 @@ Public Class Form1
             lbSchema1.Text = paroleProblema1(0 + giri) + vbCrLf + paroleProblema1(1 + giri) + vbCrLf + paroleProblema1(2 + giri)
             lbSchema2.Text = paroleProblema1(3 + giri) + vbCrLf + paroleProblema1(4 + giri) + vbCrLf + paroleProblema1(5 + giri)
             lbSchema3.Text = paroleProblema1(6 + giri) + vbCrLf + paroleProblema1(7 + giri) + vbCrLf + paroleProblema1(8 + giri)
-            unicosCHEMI = vbCrLf + vbCrLf + lbSchema1.Text
-            unicosCHEMI = unicosCHEMI + vbCrLf + vbCrLf + lbSchema2.Text
-            unicosCHEMI = unicosCHEMI + vbCrLf + vbCrLf + lbSchema3.Text
+            unicoSchema = vbCrLf + vbCrLf + lbSchema1.Text
+            unicoSchema = unicoSchema + vbCrLf + vbCrLf + lbSchema2.Text
+            unicoSchema = unicoSchema + vbCrLf + vbCrLf + lbSchema3.Text
 
             Label3.Visible = True
 
@@ -271,7 +271,7 @@ Public Class Form1
 
 
             domande()
-            ' This is incremented only after domande, so parolaICS, parolaZETA and parolaiPSILOn
+            ' This is incremented only after domande, so parolaICS, parolaZETA and parolaIPSILON
             ' see the current problem during its questions.
             problema = problema + 1
             MsgBox("fine del problema")
@@ -291,7 +291,7 @@ Public Class Form1
             ' statement before the expression is appended.
             Label8.Text = Label2.Text
             With Label8
-                .Text = .Text + "                               ESPRESSIONE " + paroleProblema1(12 + giri) + vbCrLf + " PERCORSO DEL RAGIONAMENTO RISOLUTIVO" + unicosCHEMI
+                .Text = .Text + "                               ESPRESSIONE " + paroleProblema1(12 + giri) + vbCrLf + " PERCORSO DEL RAGIONAMENTO RISOLUTIVO" + unicoSchema
 
 
 
@@ -349,7 +349,7 @@ Public Class Form1
 
     Dim inversoSegno1 As String = ":"
     Dim inversoSegno2 As String = "-"
-    Dim SEGNOuGUALE As String = "="
+    Dim segnoUguale As String = "="
 
     Dim comunicazione As String
 
@@ -435,8 +435,8 @@ Public Class Form1
 
 
         giusto = paroleProblema1(10 + giri)
-        NUMy = giusto
-        quesito = "NUMERO DI  " + parolaiPSILOn(problema)
+        NUMY = giusto
+        quesito = "NUMERO DI  " + parolaIPSILON(problema)
         ControllaRisposta()
         lbSchema1.Text = paroleProblema1(0 + giri) + vbCrLf + paroleProblema1(10 + giri) + "  " + paroleProblema1(1 + giri) + vbCrLf + NUMZ + "  " + paroleProblema1(2 + giri)
 
